@@ -1,0 +1,6 @@
+''' <summary>
+''' Layout and text are all set in the designer partial.
+''' </summary>
+Public NotInheritable Class SplashScreen
+
+End Class
