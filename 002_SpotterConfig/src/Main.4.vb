@@ -472,12 +472,12 @@ Partial Public Class Main
                 RaceGarageSetup.WriteString("General", "//Pitstop1Setting", "0")
             End If
             If PitStrat.Pitstops > 1 Then
-                RaceGarageSetup.WriteString("General", "Pitstop2Setting", Math.Ceiling(PitStrat.Pit1Fuel / MyConversionFactor))
+                RaceGarageSetup.WriteString("General", "Pitstop2Setting", Math.Ceiling(PitStrat.Pit2Fuel / MyConversionFactor))
             Else
                 RaceGarageSetup.WriteString("General", "//Pitstop2Setting", "0")
             End If
             If PitStrat.Pitstops > 2 Then
-                RaceGarageSetup.WriteString("General", "Pitstop3Setting", Math.Ceiling(PitStrat.Pit1Fuel / MyConversionFactor))
+                RaceGarageSetup.WriteString("General", "Pitstop3Setting", Math.Ceiling(PitStrat.Pit3Fuel / MyConversionFactor))
             Else
                 RaceGarageSetup.WriteString("General", "//Pitstop3Setting", "0")
             End If
