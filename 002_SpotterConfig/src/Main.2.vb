@@ -130,7 +130,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         SaveConfigs()
 
         MessageBox.Show(My.Resources.messages.mb_SettingsSaved, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Information, _
@@ -172,13 +172,13 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub tbVolume_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbVolume_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbVolume.ValueChanged
         ' This maps the 0–255 track bar to a percentage. For example, 128 / 255 * 100 = 50.2,
         ' which shows as "50%".
         lblVolumeValue.Text = CInt(tbVolume.Value / 255 * 100) & "%"
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Application.Exit()
 
     End Sub

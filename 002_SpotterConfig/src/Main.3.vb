@@ -236,12 +236,12 @@ Partial Public Class Main
 
 #End Region
 
-    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         ' Only level-1 nodes are commands; folders at level 0 cannot be removed.
         If tvSpotterCommands.SelectedNode.Level = 1 Then tvSpotterCommands.SelectedNode.Remove()
     End Sub
 
-    Private Sub txtPilfiusPath_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPilfiusPath_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPilfiusPath.Validated
         ValidatePilfiusPath()
     End Sub
 
@@ -336,11 +336,11 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub tvSpotterCommands_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub tvSpotterCommands_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvSpotterCommands.AfterSelect
         btnRemove.Enabled = (e.Node.Level = 1)
     End Sub
 
-    Private Sub txtPilfiusCommandList_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPilfiusCommandList_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPilfiusCommandList.Validated
         ValidatePilfiusCommandList()
     End Sub
 
@@ -388,7 +388,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         NewVoiceCommand.cboCategory.Items.Clear()
 
@@ -423,7 +423,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub btnBrowsePilfius_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBrowsePilfius_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowsePilfius.Click
 
         If My.Computer.FileSystem.DirectoryExists(txtPilfiusPath.Text) Then
             PilfiusFolderBrowseDialog.SelectedPath = txtPilfiusPath.Text
@@ -443,7 +443,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub btnBrowsePilfiusCommandList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBrowsePilfiusCommandList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowsePilfiusCommandList.Click
 
         If My.Computer.FileSystem.FileExists(txtPilfiusCommandList.Text) Then
             PilfiusCommandsBrowseDialog.FileName = txtPilfiusCommandList.Text

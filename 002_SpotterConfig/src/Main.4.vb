@@ -73,15 +73,15 @@ Partial Public Class Main
         TargetFile.WriteString("Setting", "RF_VERSION", srFactorVersionPrefix & strCarVersion)
     End Sub
 
-    Private Sub txtVolumeUpKey_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtVolumeUpKey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVolumeUpKey.Click
         txtVolumeUpKey.SelectAll()
     End Sub
 
-    Private Sub txtVolumeUpKey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtVolumeUpKey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVolumeUpKey.GotFocus
         txtVolumeUpKey.SelectAll()
     End Sub
 
-    Private Sub txtVolumeUpKey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtVolumeUpKey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVolumeUpKey.TextChanged
         ' A key already used by one of the other two hotkeys is refused. Undo restores the
         ' previous text, which raises TextChanged again with a value that passes.
         If txtVolumeUpKey.Text <> "" And ((txtVolumeUpKey.Text = txtSpotterEnableHotkey.Text Or txtVolumeUpKey.Text = txtNascarModeKey.Text)) Then
@@ -96,23 +96,23 @@ Partial Public Class Main
         txtVolumeUpKey.SelectAll()
     End Sub
 
-    Private Sub txtSpotterEnableHotkey_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSpotterEnableHotkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSpotterEnableHotkey.Click
         txtSpotterEnableHotkey.SelectAll()
     End Sub
 
-    Private Sub txtSpotterEnableHotkey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSpotterEnableHotkey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSpotterEnableHotkey.GotFocus
         txtSpotterEnableHotkey.SelectAll()
     End Sub
 
-    Private Sub txtNascarModeKey_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNascarModeKey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNascarModeKey.Click
         txtNascarModeKey.SelectAll()
     End Sub
 
-    Private Sub txtNascarModeKey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNascarModeKey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNascarModeKey.GotFocus
         txtNascarModeKey.SelectAll()
     End Sub
 
-    Private Sub txtNascarModeKey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNascarModeKey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNascarModeKey.TextChanged
         If txtNascarModeKey.Text <> "" And ((txtNascarModeKey.Text = txtVolumeUpKey.Text Or txtNascarModeKey.Text = txtSpotterEnableHotkey.Text)) Then
             MessageBox.Show(My.Resources.messages.mb_KeyAlreadyUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtNascarModeKey.Undo()
@@ -120,7 +120,7 @@ Partial Public Class Main
         txtNascarModeKey.SelectAll()
     End Sub
 
-    Private Sub txtSpotterEnableHotkey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSpotterEnableHotkey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSpotterEnableHotkey.TextChanged
         If txtSpotterEnableHotkey.Text <> "" And ((txtSpotterEnableHotkey.Text = txtVolumeUpKey.Text Or txtSpotterEnableHotkey.Text = txtNascarModeKey.Text)) Then
             MessageBox.Show(My.Resources.messages.mb_KeyAlreadyUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtSpotterEnableHotkey.Undo()
@@ -128,7 +128,7 @@ Partial Public Class Main
         txtSpotterEnableHotkey.SelectAll()
     End Sub
 
-    Private Sub udTireTempLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udTireTempLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udTireTempLow.ValueChanged
         ' This keeps low strictly below good. When low reaches good, good is pushed up by one
         ' increment. Setting Value outside a control's Minimum or Maximum throws, so the ranges
         ' must leave room for that step.
@@ -137,27 +137,27 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub udTireTempGood_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udTireTempGood_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udTireTempGood.ValueChanged
         ' When low is pushed down, the low handler runs again, finds the gap and stops.
         If udTireTempLow.Value > (udTireTempGood.Value - 1) Then
             udTireTempLow.Value = udTireTempGood.Value - udTireTempLow.Increment
         End If
     End Sub
 
-    Private Sub udTireWearLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udTireWearLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udTireWearLow.ValueChanged
         ' When low catches up with high, high is moved one increment above low.
         If udTireWearHigh.Value < (udTireWearLow.Value + 1) Then
             udTireWearHigh.Value = udTireWearLow.Value + udTireWearHigh.Increment
         End If
     End Sub
 
-    Private Sub udTireWearHigh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udTireWearHigh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udTireWearHigh.ValueChanged
         If udTireWearLow.Value > (udTireWearHigh.Value - 1) Then
             udTireWearLow.Value = udTireWearLow.Value - udTireWearLow.Increment
         End If
     End Sub
 
-    Private Sub txtBackgroundFile_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBackgroundFile_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBackgroundFile.Validated
         ValidateBackgroundFile()
     End Sub
 
@@ -180,7 +180,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btnBackgroundFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBackgroundFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackgroundFile.Click
         If My.Computer.FileSystem.FileExists(txtBackgroundFile.Text) Then BackgroundFileBrowseDialog.FileName = txtBackgroundFile.Text
         BackgroundFileBrowseDialog.Title = My.Resources.messages.bd_BackgroundFileBrowseDialogTitle
         BackgroundFileBrowseDialog.Filter = My.Resources.messages.bd_BackgroundFileBrowseDialogFilter
@@ -191,7 +191,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub chkVoiceCommands_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkVoiceCommands_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkVoiceCommands.CheckedChanged
         If chkVoiceCommands.Checked Then
             chkDynamicDriverNames.Enabled = True
         Else
@@ -201,13 +201,14 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub UpDownControls_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub UpDownControls_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _
+    udRearDist.KeyPress, udTimeLapDiff.KeyPress, udDelayCrush.KeyPress, udDriverMonitor.KeyPress, udGapEveryLap.KeyPress, udCheckMyBest.KeyPress, udWearDiff.KeyPress, udTireWearLow.KeyPress, udTireWearHigh.KeyPress, udTireTempLow.KeyPress, udTireTempGood.KeyPress, udTireTempHigh.KeyPress, udBrakeTempLow.KeyPress, udBrakeTempGood.KeyPress, udBrakeTempHigh.KeyPress
         ' Typed characters are discarded, so values change only through the spin buttons and their
         ' ValueChanged rules.
         e.Handled = True
     End Sub
 
-    Private Sub udBrakeTempLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udBrakeTempLow_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udBrakeTempLow.ValueChanged
         ' Brake temperatures follow the same rule as tyre temperatures: low stays strictly below
         ' good.
         If udBrakeTempGood.Value < (udBrakeTempLow.Value + 1) Then
@@ -215,13 +216,13 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub udBrakeTempGood_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udBrakeTempGood_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udBrakeTempGood.ValueChanged
         If udBrakeTempLow.Value > (udBrakeTempGood.Value - 1) Then
             udBrakeTempLow.Value = udBrakeTempGood.Value - udBrakeTempLow.Increment
         End If
     End Sub
 
-    Private Sub tmrRefreshConsumption_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrRefreshConsumption_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRefreshConsumption.Tick
         RefreshConsumption()
     End Sub
 
@@ -234,7 +235,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub txtFuelConsumption_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFuelConsumption_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuelConsumption.TextChanged
         RefreshFuelConsumption()
         RefreshPitStrategy()
     End Sub
@@ -251,20 +252,20 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub udNbLapsInRace_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udNbLapsInRace_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udNbLapsInRace.ValueChanged
         RefreshFuelConsumption()
         ' The fuel figures are refreshed before the lap count is passed to the pit strategy.
         PitStrat.RaceLaps = udNbLapsInRace.Value
     End Sub
 
-    Private Sub udSafetyBuffer_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udSafetyBuffer_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udSafetyBuffer.ValueChanged
         ' The buffer is written to the ini file at once, not when the form is saved.
         myIniFile.WriteInteger("miscellaneous", "TOLLERANCE", udSafetyBuffer.Value)
         RefreshFuelConsumption()
         RefreshPitStrategy()
     End Sub
 
-    Private Sub btnBrowseSetupFile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBrowseSetupFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrowseSetupFile.Click
         If cboPlayerProfile.SelectedIndex >= 0 Then SetupFileBrowseDialog.InitialDirectory = GetProfileFolder(sUserDataFolder, cboPlayerProfile.Text)
         SetupFileBrowseDialog.Title = My.Resources.messages.bd_SetupFileBrowseDialogTitle
         SetupFileBrowseDialog.Filter = My.Resources.messages.bd_SetupFileBrowseDialogFilter
@@ -274,7 +275,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub cboPlayerProfile_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPlayerProfile_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPlayerProfile.SelectedIndexChanged
         If cboPlayerProfile.SelectedIndex >= 0 Then
             Dim plrFile As String = GetProfileFolder(sUserDataFolder, cboPlayerProfile.Text) & "\" & cboPlayerProfile.Text & ".plr"
 
@@ -294,7 +295,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub chkISISpotter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkISISpotter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkISISpotter.CheckedChanged
         If cboPlayerProfile.SelectedIndex >= 0 Then
             Dim plrFile As String = GetProfileFolder(sUserDataFolder, cboPlayerProfile.Text) & "\" & cboPlayerProfile.Text & ".plr"
 
@@ -307,7 +308,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub optLiters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLiters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLiters.CheckedChanged
         If optLiters.Checked Then
             MyConversionFactor = 1  'Define current conversion rate
             RefreshConsumption()
@@ -334,7 +335,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub optGallons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optGallons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optGallons.CheckedChanged
         If optGallons.Checked Then
             ' Values stored in litres are multiplied by this factor for display and divided by it
             ' when saved.
@@ -367,7 +368,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub TabSpotterConfig_Selecting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs)
+    Private Sub TabSpotterConfig_Selecting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabSpotterConfig.Selecting
         btnSave.Visible = TabSpotterConfig.SelectedIndex < (TabSpotterConfig.TabCount - 2)
     End Sub
 
@@ -487,7 +488,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btnEditUserCommandList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEditUserCommandList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditUserCommandList.Click
         ' Quotes are removed so the list fits inside a single pair on the command line. The path
         ' box must end with a backslash, because the program name is appended directly.
         Dim sPilfiusCommandList As String = txtPilfiusCommandList.Text.Replace("""", "")
@@ -495,7 +496,7 @@ Partial Public Class Main
         Shell(txtPilfiusPath.Text & "Pilfius!.exe -list:""" & sPilfiusCommandList & """", AppWinStyle.NormalFocus, True)
     End Sub
 
-    Private Sub btnSaveToSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveToSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveToSetup.Click
         If txtSelectedSetup.Text Like "*.svm" Then
             SaveSetup(txtSelectedSetup.Text)
         Else
@@ -503,7 +504,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btnSaveSetupAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveSetupAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveSetupAs.Click
         Dim SourceSetupFile As String
 
         If txtSelectedSetup.Text Like "*.svm" Then
@@ -526,7 +527,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub tbBackgroundVolume_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbBackgroundVolume_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBackgroundVolume.ValueChanged
         ' The trackbar runs from 0 to 255 and is shown as a percentage: 128 shows as 50%.
         lblBackgroundVolumeValue.Text = CInt((tbBackgroundVolume.Value / 255) * 100) & "%"
     End Sub

@@ -9,7 +9,8 @@ Partial Public Class Main
     Inherits Form
 
 #Region "Help buttons"
-    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _
+    btnHelp11.Click, btnHelp21.Click, btnHelp22.Click, btnHelp23.Click, btnHelp24.Click, btnHelp61.Click, btnHelp62.Click, btnHelp81.Click
         Dim MyButton As Button = CType(sender, Button)
         Dim myHelp As Help
         ' The help file is chosen per UI culture, so "de-DE" opens SpotterAddon\de-DE\de-DE.hlp.
@@ -32,7 +33,7 @@ Partial Public Class Main
 
 #End Region
 
-    Private Sub rFactorVersionChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub rFactorVersionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles optv1_250.CheckedChanged, optv1_255.CheckedChanged, optvOther.CheckedChanged
         ' The version text box is editable only while the "other" option is checked.
         txtrFactorVersion.Enabled = optvOther.Checked
         If txtrFactorVersion.Enabled Then txtrFactorVersion.Focus()
@@ -40,21 +41,21 @@ Partial Public Class Main
 
 #Region "Handlers"
 
-    Private Sub chkEnableCarMismatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkEnableCarMismatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableCarMismatch.CheckedChanged
         txtCarMismatchURL.Enabled = chkEnableCarMismatch.Checked
     End Sub
 
-    Private Sub chkEnableTrackMismatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkEnableTrackMismatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableTrackMismatch.CheckedChanged
         txtTrackMismatchURL.Enabled = chkEnableTrackMismatch.Checked
     End Sub
 
-    Private Sub btnLoadInGameSetup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLoadInGameSetup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoadInGameSetup.Click
         ReadSetup("")
     End Sub
 
 #Region "Play sample"
 
-    Private Sub btnPlaySampleFile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPlaySampleFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPlaySampleFile.Click
         Dim SoundFilePath As String = AppStartupPath & "\GameData\Sounds\PIT\" & cboSoundPack.Text
 
         Dim RandomFileNumber As Integer
@@ -126,11 +127,11 @@ Partial Public Class Main
 
 #End Region
 
-    Private Sub chkPushToTalk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPushToTalk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPushToTalk.CheckedChanged
         lblPTTWarning.Visible = chkPushToTalk.Checked
     End Sub
 
-    Private Sub btnSetAsActive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSetAsActive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetAsActive.Click
         My.Settings.ActiveSpotterProfile = myIniFile.ShortFileName
         lblActiveProfileName.Text = My.Settings.ActiveSpotterProfile
         SaveConfigs()
@@ -141,7 +142,7 @@ Partial Public Class Main
         Return 1
     End Function
 
-    Private Sub cboSpotterProfile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboSpotterProfile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSpotterProfile.SelectedIndexChanged
         Dim UserAnswer As Integer
 
         If MyBase.Created Then
@@ -216,7 +217,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If MessageBox.Show(Replace(My.Resources.messages.mb_ProfileDeletionConfirmation, "[ProfileName]", Chr(34) & cboSpotterProfile.Text & Chr(34)), My.Resources.messages.mb_Title, MessageBoxButtons.YesNo) = DialogResult.Yes Then
             My.Computer.FileSystem.DeleteFile(myIniFile.FileName)
             cboSpotterProfile.Items.RemoveAt(cboSpotterProfile.SelectedIndex)
@@ -225,7 +226,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btnCopyAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyAs.Click
         NewProfile.ShowDialog()
         If NewProfile.NewProfileName <> "" Then
             ' CopyFile without overwrite throws when a profile of that name already exists.
@@ -235,7 +236,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub chkMergeWithUserCommandFile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMergeWithUserCommandFile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMergeWithUserCommandFile.CheckedChanged
         txtPilfiusCommandList.Enabled = chkMergeWithUserCommandFile.Checked
         btnBrowsePilfiusCommandList.Enabled = chkMergeWithUserCommandFile.Checked
         btnEditUserCommandList.Enabled = chkMergeWithUserCommandFile.Checked
@@ -252,13 +253,13 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub pbELDATIALogo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pbELDATIALogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbELDATIALogo.Click
         Process.Start("iexplore", "http://www.speedclub.example")
     End Sub
 
 #Region "Language"
 
-    Private Sub cboLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLanguage.SelectedIndexChanged
         If MyBase.Created Then
             Dim cultures As CultureInfo() = CultureInfo.GetCultures(CultureTypes.AllCultures)
             Dim culture As CultureInfo
@@ -301,11 +302,11 @@ Partial Public Class Main
 
 #Region "Driver config command buttons"
 
-    Private Sub btnSRcpl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSRcpl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSRcpl.Click
         System.Diagnostics.Process.Start(btnSRcpl.Tag)
     End Sub
 
-    Private Sub llSupportForum_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub llSupportForum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles llSupportForum.Click
         System.Diagnostics.Process.Start(llSupportForum.Tag)
     End Sub
 
@@ -337,7 +338,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub btnLaunchAll_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnLaunchAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLaunchAll.Click
         Dim counter As Integer
 
         ' The simulator entry and the Teamspeak entry use their own launch handlers with the form
@@ -360,7 +361,7 @@ Partial Public Class Main
         Next
     End Sub
 
-    Private Sub btnAddShortcut_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnAddShortcut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddShortcut.Click
         NewShortcut.ShowDialog()
         ' Blank or whitespace-only commands are rejected, but the text is stored untrimmed.
         If Trim(NewShortcut.NewCommand) <> "" Then
@@ -394,12 +395,12 @@ Partial Public Class Main
         Next
     End Sub
 
-    Private Sub btnAddTeamspeak_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnAddTeamspeak_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddTeamspeak.Click
         lbApplications.Items.Add("Teamspeak")
         RebuildLaunchAllSequenceSetting()
     End Sub
 
-    Private Sub btnAddrFactor_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnAddrFactor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddrFactor.Click
         lbApplications.Items.Add(srFactorProcessName)
         RebuildLaunchAllSequenceSetting()
     End Sub

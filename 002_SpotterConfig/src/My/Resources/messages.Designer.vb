@@ -55,21 +55,21 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend Shared ReadOnly Property bd_VallevoCommandBrowseDialogFilter() As String
+        Friend Shared ReadOnly Property bd_PilfiusCommandBrowseDialogFilter() As String
             Get
-                Return ResourceManager.GetString("bd_VallevoCommandBrowseDialogFilter", resourceCulture)
+                Return ResourceManager.GetString("bd_PilfiusCommandBrowseDialogFilter", resourceCulture)
             End Get
         End Property
 
-        Friend Shared ReadOnly Property bd_VallevoCommandBrowseDialogTitle() As String
+        Friend Shared ReadOnly Property bd_PilfiusCommandBrowseDialogTitle() As String
             Get
-                Return ResourceManager.GetString("bd_VallevoCommandBrowseDialogTitle", resourceCulture)
+                Return ResourceManager.GetString("bd_PilfiusCommandBrowseDialogTitle", resourceCulture)
             End Get
         End Property
 
-        Friend Shared ReadOnly Property bd_SelectVallevoPath() As String
+        Friend Shared ReadOnly Property bd_SelectPilfiusPath() As String
             Get
-                Return ResourceManager.GetString("bd_SelectVallevoPath", resourceCulture)
+                Return ResourceManager.GetString("bd_SelectPilfiusPath", resourceCulture)
             End Get
         End Property
 
@@ -301,9 +301,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend Shared ReadOnly Property mb_VallevoPathNotFound() As String
+        Friend Shared ReadOnly Property mb_PilfiusPathNotFound() As String
             Get
-                Return ResourceManager.GetString("mb_VallevoPathNotFound", resourceCulture)
+                Return ResourceManager.GetString("mb_PilfiusPathNotFound", resourceCulture)
             End Get
         End Property
 
