@@ -323,14 +323,15 @@ Public Class CustomMessage
         ' at ResumeLayout.
         Me.SuspendLayout()
 
-        ' Items.Clear below drops the selection, so the index is saved first and restored after
-        ' the items are rebuilt.
+        ' The index is saved first and restored after the items are rebuilt. The selection is
+        ' dropped before Items.Clear, which under Mono keeps the old index and shifts it on each Add.
         SS = Me.udPriority.SelectedIndex
 
         ' Localize Label
         lblMessageName.Text = My.Resources.messages.ResourceManager.GetString("cm_" & Replace(Me.SectionName, " ", "_"))
 
         ' Localize "Priority" ComboBox
+        udPriority.SelectedIndex = -1
         udPriority.Items.Clear()
         resources.ApplyResources(udPriority, udPriority.Name)
         ' The items must be added in the same order as in InitializeComponent, because the stored

@@ -16,7 +16,7 @@ Partial Public Class Main
 
         cboLanguage.Items.Clear()
         For Each culture As CultureInfo In CultureInfo.GetCultures(CultureTypes.AllCultures)
-            If culture.Name <> "" And (culture.Name = My.Settings.UICulture Or My.Computer.FileSystem.FileExists(sLanguagesPath & "\" & culture.Name & LanguageFileExtension)) Then
+            If culture.Name = My.Settings.UICulture Or My.Computer.FileSystem.FileExists(sLanguagesPath & "\" & culture.Name & LanguageFileExtension) Then
                 cboLanguage.Items.Add(culture.NativeName)
             End If
         Next
