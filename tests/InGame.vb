@@ -10,7 +10,7 @@ Imports System.Runtime.CompilerServices
 ''' one folder below a new stand-in game folder copied from stubs/game.
 ''' </summary>
 Public Module InGame
-    Public ReadOnly RepoRoot As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Public ReadOnly RepoRoot As String = If(Environment.GetEnvironmentVariable("IN_GAME_REPO"), Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..")))
 
     ''' <summary>
     ''' In the test runner: runs the calling test in a child process with its executable folder
@@ -18,7 +18,7 @@ Public Module InGame
     ''' the child: returns False, so the test's body runs there.
     ''' </summary>
     Public Function RunInGame(ByVal oTest As Object, ByVal sExeFolder As String, <CallerMemberName> Optional ByVal sMethod As String = "") As Boolean
-        If Environment.GetEnvironmentVariable("IN_GAME_TEST") = "1" Then Return False
+        If Environment.GetEnvironmentVariable("IN_GAME_REPO") IsNot Nothing Then Return False
         Dim sGame As String = Path.Combine(Path.GetTempPath(), "game-" & Guid.NewGuid().ToString("N"))
         Dim sExe As String = Path.Combine(sGame, sExeFolder)
         CopyFolder(Path.Combine(RepoRoot, "stubs", "game"), sGame)
@@ -27,12 +27,13 @@ Public Module InGame
         oStart.UseShellExecute = False
         oStart.RedirectStandardOutput = True
         oStart.WorkingDirectory = sExe
-        oStart.EnvironmentVariables("IN_GAME_TEST") = "1"
+        oStart.EnvironmentVariables("IN_GAME_REPO") = RepoRoot
         oStart.EnvironmentVariables("MONO_IOMAP") = "all"
         Using oChild As Process = Process.Start(oStart)
-            Dim sOutput As String = oChild.StandardOutput.ReadToEnd()
+            Dim tOutput As Threading.Tasks.Task(Of String) = oChild.StandardOutput.ReadToEndAsync()
+            If Not oChild.WaitForExit(120000) Then oChild.Kill()
             oChild.WaitForExit()
-            Assert.True(oChild.ExitCode = 0, sOutput)
+            Assert.True(oChild.ExitCode = 0, tOutput.Result)
         End Using
         Directory.Delete(sGame, True)
         Return True

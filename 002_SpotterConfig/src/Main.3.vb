@@ -118,7 +118,7 @@ Partial Public Class Main
         If My.Computer.FileSystem.DirectoryExists(AppStartupPath & "\GameData\Sounds\PIT") Then
             For Each target In My.Computer.FileSystem.GetDirectories(AppStartupPath & "\GameData\Sounds\PIT", FileIO.SearchOption.SearchTopLevelOnly, "*")
                 'add the item to the list
-                cboSoundPack.Items.Add(target.Substring(target.LastIndexOf("\") + 1))
+                cboSoundPack.Items.Add(My.Computer.FileSystem.GetName(target))
             Next target
             'Get the last used sound pack and select it in the list if it exists in the settings
             strLastSoundPackUsed = myIniFile.GetString("Setting", "SoundPack", "")

@@ -509,7 +509,7 @@ Partial Public Class Main
 
         If txtSelectedSetup.Text Like "*.svm" Then
             ' This uses the folder part of the selected setup path.
-            SetupSaveDialog.InitialDirectory = txtSelectedSetup.Text.Substring(0, txtSelectedSetup.Text.LastIndexOf("\"))
+            SetupSaveDialog.InitialDirectory = My.Computer.FileSystem.GetParentPath(txtSelectedSetup.Text)
             SourceSetupFile = txtSelectedSetup.Text
         Else
             SetupSaveDialog.InitialDirectory = GetProfileFolder(sUserDataFolder, cboPlayerProfile.Text) & "\Settings"
