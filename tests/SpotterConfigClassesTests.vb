@@ -1,12 +1,9 @@
-Imports System.Globalization
-Imports System.Threading
 Imports SpotterConfig
 
 ''' <summary>
 ''' Tests of the settings program's pit strategy, help window, copy profile, language switch and
-''' player profile check.
+''' player profile check; those through the main form run in a stand-in game folder (see InGame).
 ''' </summary>
-<Collection("SpotterConfig")>
 Public Class SpotterConfigClassesTests
 
     Private Shared Function RowLaps(ByVal oPit As PitStrategy) As Integer()
@@ -89,201 +86,155 @@ Public Class SpotterConfigClassesTests
         Next
     End Sub
 
-    ''' <summary>
-    ''' The game folder is the parent of the program's folder: SpotterAddon with the command list,
-    ''' the player profiles Player (spotter on, with its setup) and Other (Sound Detail 5).
-    ''' </summary>
-    Private Shared Function GameFolder() As String
-        Dim sGame As String = Directory.GetParent(Application.StartupPath).FullName
-        For Each sFolder As String In New String() {"SpotterAddon", "UserData"}
-            If Directory.Exists(Path.Combine(sGame, sFolder)) Then Directory.Delete(Path.Combine(sGame, sFolder), True)
-        Next
-        Directory.CreateDirectory(Path.Combine(sGame, "SpotterAddon/Languages"))
-        File.WriteAllText(Path.Combine(sGame, "SpotterAddon/SpotterCommand.lcl"), "COMMAND fourty laps" & vbLf)
-        Directory.CreateDirectory(Path.Combine(sGame, "UserData/Player"))
-        File.WriteAllText(Path.Combine(sGame, "UserData/Player/Player.plr"), "[Sound Options]" & vbLf & "Sound Detail=""2""" & vbLf)
-        File.WriteAllText(Path.Combine(sGame, "UserData/Player/tempGarage.svm"), "[General]" & vbLf & "FuelSetting=60" & vbLf & "NumPitstopsSetting=0" & vbLf)
-        Directory.CreateDirectory(Path.Combine(sGame, "UserData/Other"))
-        File.WriteAllText(Path.Combine(sGame, "UserData/Other/Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
-        Return sGame
+    Private Function Game(ByVal sPath As String) As String
+        Return Directory.GetParent(Application.StartupPath).FullName & sPath
     End Function
 
     ''' <summary>
-    ''' Starts Main on the game folder and shows it, with the tab that holds the controls to use.
+    ''' Starts the main form as SpotterConfig's start does, with the settings at their defaults
+    ''' and the player profile Player last used, and shows the tab that holds the controls to use.
     ''' </summary>
     Private Function StartMain(ByVal oTab As Func(Of Main, TabPage)) As Main
-        Dim oMain As Main
-        SpotterConfig.My.MySettings.Default.UICulture = "en-US"
+        SpotterConfig.My.MySettings.Default.Reset()
         SpotterConfig.My.MySettings.Default.LastProfileUsed = "Player"
-        SpotterConfig.My.MySettings.Default.ActiveSpotterProfile = "Default"
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo("en-US")
         MyDialogTimer.Start()
-        oMain = New Main()
+        Dim oMain As Main = SpotterConfig.My.MyProject.Forms.Main
         oMain.Show()
         oMain.TabSpotterConfig.SelectedTab = oTab(oMain)
         Application.DoEvents()
         Return oMain
     End Function
 
-    Private Sub EndMain(ByVal oMain As Main)
-        MyDialogTimer.Stop()
-        For Each oForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If oForm IsNot oMain Then oForm.Dispose()
-        Next
-        oMain.Dispose()
-        Thread.CurrentThread.CurrentUICulture = New CultureInfo("en-US")
-    End Sub
-
     <Fact>
     Public Sub C2_PlayerProfileWithUnknownSpotterValueIsOfferedTheFix()
-        Dim sGame As String = GameFolder()
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Directory.CreateDirectory(Game("\UserData\Other"))
+        File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
         Dim bAsked As Boolean = False
-        SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = False
         MyAnswers("CustomToolTip") = Sub(f)
                                          bAsked = True
                                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CType(f, CustomToolTip).llAction, New Object() {EventArgs.Empty})
                                      End Sub
-        Try
-            Assert.True(oMain.chkISISpotter.Checked)
-            MyMessageBoxes = 0
-            oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
-            Assert.True(bAsked)
-            Assert.Equal("2", New IniFile(Path.Combine(sGame, "UserData/Other/Other.plr")).GetString("Sound Options", "Sound Detail", ""))
-            Assert.Equal(1, MyMessageBoxes)
-        Finally
-            EndMain(oMain)
-        End Try
+        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        Assert.True(oMain.chkISISpotter.Checked)
+
+        MyMessageBoxes = 0
+        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
+        Assert.True(bAsked)
+        Assert.Equal("""2""", File.ReadAllLines(Game("\UserData\Other\Other.plr"))(1).Split("="c)(1))
+        Assert.Equal(1, MyMessageBoxes)
     End Sub
 
     <Fact>
     Public Sub C2_DontAskAgainLeavesThePlayerProfileAlone()
-        Dim sGame As String = GameFolder()
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Directory.CreateDirectory(Game("\UserData\Other"))
+        File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
         Dim bAsked As Boolean = False
         MyAnswers("CustomToolTip") = Sub(f)
                                          bAsked = True
                                          f.Hide()
                                      End Sub
-        Try
-            SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = True
-            oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
-            Assert.False(bAsked)
-            Assert.Equal("5", New IniFile(Path.Combine(sGame, "UserData/Other/Other.plr")).GetString("Sound Options", "Sound Detail", ""))
-        Finally
-            SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = False
-            EndMain(oMain)
-        End Try
+        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+
+        SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = True
+        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
+        Assert.False(bAsked)
+        Assert.Equal("5", New IniFile(Game("\UserData\Other\Other.plr")).GetString("Sound Options", "Sound Detail", ""))
     End Sub
 
     <Fact>
-    Public Sub C9_SaveToSetupWritesEachStopsOwnFuel()
-        Dim sGame As String = GameFolder()
-        Dim oMain As Main
-        Dim oSetup As IniFile = New IniFile(Path.Combine(sGame, "UserData/Player/tempGarage.svm"))
-        File.WriteAllText(Path.Combine(sGame, "SpotterAddon/SpotterConfig.ini"), "[miscellaneous]" & vbLf & "AVARAGELAP=2" & vbLf)
-        oMain = StartMain(Function(m) m.TabPage5)
-        Try
-            ' The fuel per lap comes from SpotterConfig.ini on the refresh timer.
-            Dim dStart As Date = Now
-            Do While oMain.txtFuelConsumption.Text <> "2.00" And Now < dStart.AddSeconds(5)
-                Application.DoEvents()
-            Loop
-            ' 10 laps of 2 with the default profile's 10% buffer make 2.2 a lap; two stops give
-            ' 4, 3 and 3 laps, and stop 2 gets one lap more.
-            oMain.udNbLapsInRace.Value = 10
-            oMain.PitStrat.nlrPitstops.btnIncrement.PerformClick()
-            oMain.PitStrat.nlrPitstops.btnIncrement.PerformClick()
-            oMain.PitStrat.nlrPit2.btnIncrement.PerformClick()
-            oMain.btnSaveToSetup.PerformClick()
-            Assert.Equal("9", oSetup.GetString("General", "FuelSetting", ""))
-            Assert.Equal("2", oSetup.GetString("General", "NumPitstopsSetting", ""))
-            Assert.Equal("7", oSetup.GetString("General", "Pitstop1Setting", ""))
-            Assert.Equal("9", oSetup.GetString("General", "Pitstop2Setting", ""))
-            Assert.Equal("0", oSetup.GetString("General", "//Pitstop3Setting", ""))
-        Finally
-            EndMain(oMain)
-        End Try
+    Public Sub C9_PitStrategyIsSavedToTheSetup_EachStopItsOwnFuel()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Dim oSetup As IniFile = New IniFile(Game("\UserData\Player\tempGarage.svm"))
+        Call New IniFile(Game("\SpotterAddon\SpotterConfig.ini")).WriteString("miscellaneous", "AVARAGELAP", "2")
+        Dim oMain As Main = StartMain(Function(m) m.TabPage5)
+        Dim dStop As Date = Now.AddSeconds(3)
+        Do While oMain.txtFuelConsumption.Text <> "2.00" And Now < dStop
+            Application.DoEvents()
+        Loop
+
+        ' 10 laps of 2 with the default profile's 10% buffer make 2.2 a lap; two stops give 4, 3
+        ' and 3 laps, and stop 2 gets one lap more.
+        oMain.udNbLapsInRace.Value = 10
+        oMain.PitStrat.nlrPitstops.btnIncrement.PerformClick()
+        oMain.PitStrat.nlrPitstops.btnIncrement.PerformClick()
+        oMain.PitStrat.nlrPit2.btnIncrement.PerformClick()
+        oMain.btnSaveToSetup.PerformClick()
+        Assert.Equal("9", oSetup.GetString("General", "FuelSetting", ""))
+        Assert.Equal("2", oSetup.GetString("General", "NumPitstopsSetting", ""))
+        Assert.Equal("7", oSetup.GetString("General", "Pitstop1Setting", ""))
+        Assert.Equal("9", oSetup.GetString("General", "Pitstop2Setting", ""))
+        Assert.Equal("0", oSetup.GetString("General", "//Pitstop3Setting", ""))
     End Sub
 
     <Fact>
     Public Sub C10_CopyAsMakesANewProfile_CancelMakesNone()
-        Dim sGame As String = GameFolder()
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        If RunInGame(Me, "SpotterConfig") Then Return
         Dim bOK As Boolean = True
         MyAnswers("NewProfile") = Sub(f)
                                       CType(f, NewProfile).txtProfileName.Text = "Copy1"
                                       If bOK Then CType(f, NewProfile).btnOK.PerformClick() Else CType(f, NewProfile).btnCancel.PerformClick()
                                   End Sub
-        Try
-            oMain.btnCopyAs.PerformClick()
-            Assert.True(File.Exists(Path.Combine(sGame, "SpotterAddon/Profiles/Copy1.ini")))
-            Assert.Equal("Copy1", oMain.cboSpotterProfile.Text)
+        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
 
-            ' The dialog is shown again: Cancel gives no name, so nothing is copied over Copy1.
-            bOK = False
-            oMain.btnCopyAs.PerformClick()
-            Assert.Equal("", SpotterConfig.My.MyProject.Forms.NewProfile.NewProfileName)
-            Assert.Equal(2, oMain.cboSpotterProfile.Items.Count)
-        Finally
-            EndMain(oMain)
-        End Try
+        oMain.btnCopyAs.PerformClick()
+        Assert.True(File.Exists(Game("\SpotterAddon\Profiles\Copy1.ini")))
+        Assert.Equal("Copy1", oMain.cboSpotterProfile.Text)
+
+        ' The dialog is shown again: Cancel gives no name, so nothing is copied over Copy1.
+        bOK = False
+        oMain.btnCopyAs.PerformClick()
+        Assert.Equal("", SpotterConfig.My.MyProject.Forms.NewProfile.NewProfileName)
+        Assert.Equal(2, oMain.cboSpotterProfile.Items.Count)
     End Sub
 
     <Fact>
-    Public Sub C11_LanguageListSwitchesTheInterfaceCulture()
-        Dim sGame As String = GameFolder()
-        Dim oMain As Main
-        File.WriteAllText(Path.Combine(sGame, "SpotterAddon/Languages/de-DE.lng"), "")
-        oMain = StartMain(Function(m) m.TabPage2)
+    Public Sub C11_TheLanguageListSwitchesTheInterfaceCulture()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Directory.CreateDirectory(Game("\SpotterAddon\Languages"))
+        File.WriteAllText(Game("\SpotterAddon\Languages\de-DE.lng"), "")
+        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
         Dim oRow As CustomMessage = CType(oMain.LayoutPanel.Controls(0), CustomMessage)
         Dim iPriority As Integer = oRow.udPriority.SelectedIndex
-        Try
-            Assert.Equal(New String() {"Deutsch (Deutschland)", "English (United States)"}, oMain.cboLanguage.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
-            Assert.Equal("English (United States)", oMain.cboLanguage.Text)
+        Assert.Equal(New String() {"Deutsch (Deutschland)", "English (United States)"}, oMain.cboLanguage.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
+        Assert.Equal("English (United States)", oMain.cboLanguage.Text)
 
-            oMain.btnSave.Text = "x"
-            oMain.cboLanguage.SelectedIndex = oMain.cboLanguage.FindStringExact("Deutsch (Deutschland)")
-            Assert.Equal("de-DE", SpotterConfig.My.MySettings.Default.UICulture)
-            Assert.Equal("de-DE", Thread.CurrentThread.CurrentUICulture.Name)
-            ' The form took its resources again; no translation ships, so the neutral ones.
-            Assert.Equal("Save", oMain.btnSave.Text)
-            Assert.Equal(iPriority, oRow.udPriority.SelectedIndex)
-            Assert.Equal(iPriority, oRow.EventPriority)
-            Assert.True(oMain.Visible)
-        Finally
-            SpotterConfig.My.MySettings.Default.UICulture = "en-US"
-            EndMain(oMain)
-        End Try
+        oMain.btnSave.Text = "x"
+        oMain.cboLanguage.SelectedIndex = oMain.cboLanguage.FindStringExact("Deutsch (Deutschland)")
+        Assert.Equal("de-DE", SpotterConfig.My.MySettings.Default.UICulture)
+        Assert.Equal("de-DE", Threading.Thread.CurrentThread.CurrentUICulture.Name)
+        ' The form took its resources again; no translation ships, so the neutral ones.
+        Assert.Equal("Save", oMain.btnSave.Text)
+        Assert.Equal(iPriority, oRow.udPriority.SelectedIndex)
+        Assert.Equal(iPriority, oRow.EventPriority)
+        Assert.True(oMain.Visible)
     End Sub
 
     <Fact>
-    Public Sub C12_HelpButtonShowsItsSection_OrSaysTheFileIsMissing()
-        Dim sGame As String = GameFolder()
+    Public Sub C12_AHelpButtonShowsItsSection_OrSaysTheFileIsMissing()
+        If RunInGame(Me, "SpotterConfig") Then Return
         Dim oMain As Main = StartMain(Function(m) m.TabPage5)
-        Try
-            MyMessageBoxes = 0
-            oMain.btnHelp81.PerformClick()
-            Assert.Equal(1, MyMessageBoxes)
+        MyMessageBoxes = 0
+        oMain.btnHelp81.PerformClick()
+        Assert.Equal(1, MyMessageBoxes)
 
-            Directory.CreateDirectory(Path.Combine(sGame, "SpotterAddon/en-US"))
-            File.WriteAllText(Path.Combine(sGame, "SpotterAddon/en-US/en-US.hlp"), "[Help81]" & vbLf & "Fuel = laps x fuel per lap." & vbLf & "Second paragraph." & vbLf)
-            oMain.btnHelp81.PerformClick()
-            Dim oHelp As SpotterConfig.Help = Application.OpenForms.OfType(Of SpotterConfig.Help)().Single()
-            Assert.True(oHelp.Visible)
-            Assert.Equal("Fuel = laps x fuel per lap." & vbNewLine & vbNewLine & "Second paragraph.", oHelp.txtHelp.Text)
-        Finally
-            EndMain(oMain)
-        End Try
+        Directory.CreateDirectory(Game("\SpotterAddon\en-US"))
+        File.WriteAllText(Game("\SpotterAddon\en-US\en-US.hlp"), "[Help81]" & vbLf & "Fuel = laps x fuel per lap." & vbLf & "Second paragraph." & vbLf)
+        oMain.btnHelp81.PerformClick()
+        Dim oHelp As SpotterConfig.Help = Application.OpenForms.OfType(Of SpotterConfig.Help)().Single()
+        Assert.True(oHelp.Visible)
+        Assert.Equal("Fuel = laps x fuel per lap." & vbNewLine & vbNewLine & "Second paragraph.", oHelp.txtHelp.Text)
     End Sub
 
     <Fact>
-    Public Sub Help_SectionMissingOrEmptyIsNotDefined()
-        Dim sFile As String = Path.Combine(Path.GetTempPath(), "SpotterConfigClassesTests.hlp")
+    Public Sub Help_ASectionMissingOrEmptyIsNotDefined()
+        Dim sFile As String = Path.GetTempFileName()
         File.WriteAllText(sFile, "[Help11]" & vbLf & vbLf & "[Help21]" & vbLf & "Text" & vbLf)
         Assert.False(New SpotterConfig.Help(sFile, "Help11").HelpSectionIsDefined)
         Assert.False(New SpotterConfig.Help(sFile, "Help62").HelpSectionIsDefined)
         Assert.True(New SpotterConfig.Help(sFile, "Help21").HelpSectionIsDefined)
+        File.Delete(sFile)
     End Sub
 
 #End Region
