@@ -552,6 +552,8 @@ Public Class VR
             sLogLines(UBound(sLogLines)) = Now.ToString() & " - " & sText
 
             LogFile = New System.IO.StreamWriter(Application.StartupPath & sLogFile)
+            ' Lines end in CR LF on every system, as the split above expects.
+            LogFile.NewLine = vbCrLf
             ' Keeps the newest lines only, counting from the index UBound - iLogFileLimit - 1.
             ' With UBound 3000 the loop writes indices 499 to 3000, which is 2502 lines. Below
             ' that size it writes everything.
@@ -623,7 +625,12 @@ Public Class VR
         ' including spotter names and the disable test mode phrase, re-enables the spotter
         ' commands and is written to the output file.
         If e.Result.Text = EnableTestModeCall Then
-            'nothing to do, just need to pocess the Sub below
+            ' Test mode goes on with the debug grammar; the DisableTestModeCall case of
+            ' grDebug_SpeechRecognized turns both off.
+            bTestModeEnabled = True
+            grDebug.Enabled = True
+            DoUpdateLastRecognizedCommand(e.Result.Text)
+            ss.SpeakAsync("Test mode enabled.")
         ElseIf e.Result.Text = EnableAdminCommandsCall Then
             grAdmin.Enabled = True
             grCommands.Enabled = False
