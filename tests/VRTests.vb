@@ -238,6 +238,7 @@ Public Class VRTests
     Public Sub V8_SecondLaunchHandsItsCommandToTheFirst()
         Start()
         Say("Enable test mode", "Spotter")
+        WaitFor(Function() Spoken("Spotter"))
         SecondLaunch("pitstrategy 3 10 20 liters")
         SecondLaunch("say ""over and out""")
         WaitFor(Function() Spoken("over and out"))

@@ -14,6 +14,7 @@ Public Class clsKeyboard
 
         For i = 1 To iRepeat
             For Each cKey As Char In sData
+                ' SendKeys reads + ^ % ( ) { } as commands; in braces each is typed as itself.
                 If "+^%(){}".IndexOf(cKey) >= 0 Then
                     SendKeys.SendWait("{" & cKey & "}")
                 Else
