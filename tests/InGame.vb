@@ -29,6 +29,7 @@ Public Module InGame
         oStart.WorkingDirectory = sExe
         oStart.EnvironmentVariables("IN_GAME_REPO") = RepoRoot
         oStart.EnvironmentVariables("MONO_IOMAP") = "all"
+        oStart.EnvironmentVariables("XDG_DATA_HOME") = sGame
         Using oChild As Process = Process.Start(oStart)
             Dim tOutput As Threading.Tasks.Task(Of String) = oChild.StandardOutput.ReadToEndAsync()
             If Not oChild.WaitForExit(120000) Then oChild.Kill()

@@ -334,5 +334,8 @@ Public Class SpotterConfigTests
 
         oMain.btnClose.PerformClick()
         Assert.True(oMain.IsDisposed)
+        SpotterConfig.My.MySettings.Default.Reload()
+        Assert.Equal("Player", SpotterConfig.My.MySettings.Default.LastProfileUsed)
+        Assert.Equal("en-US", SpotterConfig.My.MySettings.Default.UICulture)
     End Sub
 End Class
