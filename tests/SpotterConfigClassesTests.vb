@@ -1,10 +1,12 @@
 Imports SpotterConfig
+Imports Messages = SpotterConfig.My.Resources.messages
 
 ''' <summary>
 ''' Tests of the settings program's pit strategy, help window, copy profile, language switch and
 ''' player profile check; those through the main form run in a stand-in game folder (see InGame).
 ''' </summary>
 Public Class SpotterConfigClassesTests
+    Inherits MainFormTests
 
     Private Shared Function RowLaps(ByVal oPit As PitStrategy) As Integer()
         Return New Integer() {oPit.nlrStart.Laps, oPit.nlrPit1.Laps, oPit.nlrPit2.Laps, oPit.nlrPit3.Laps}
@@ -67,62 +69,18 @@ Public Class SpotterConfigClassesTests
 
 #Region "Through Main"
 
-    ' Dialogs met on the way, answered by the timer: MessageBox forms are closed and counted,
-    ' other forms are handed to the answer the test set for their type.
-    Private MyMessageBoxes As Integer
-    Private MyAnswers As New Dictionary(Of String, Action(Of Form))
-    Private WithEvents MyDialogTimer As New System.Windows.Forms.Timer() With {.Interval = 200}
-
-    Private Sub MyDialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles MyDialogTimer.Tick
-        For Each oForm As Form In Application.OpenForms
-            If oForm.Visible And oForm.GetType().Name = "MessageBoxForm" Then
-                MyMessageBoxes += 1
-                oForm.Close()
-                Exit For
-            ElseIf oForm.Visible And MyAnswers.ContainsKey(oForm.GetType().Name) Then
-                MyAnswers(oForm.GetType().Name)(oForm)
-                Exit For
-            End If
-        Next
-    End Sub
-
-    Private Function Game(ByVal sPath As String) As String
-        Return Directory.GetParent(Application.StartupPath).FullName & sPath
-    End Function
-
-    ''' <summary>
-    ''' Starts the main form as SpotterConfig's start does, with the settings at their defaults
-    ''' and the player profile Player last used, and shows the tab that holds the controls to use.
-    ''' </summary>
-    Private Function StartMain(ByVal oTab As Func(Of Main, TabPage)) As Main
-        SpotterConfig.My.MySettings.Default.Reset()
-        SpotterConfig.My.MySettings.Default.LastProfileUsed = "Player"
-        MyDialogTimer.Start()
-        Dim oMain As Main = SpotterConfig.My.MyProject.Forms.Main
-        oMain.Show()
-        oMain.TabSpotterConfig.SelectedTab = oTab(oMain)
-        Application.DoEvents()
-        Return oMain
-    End Function
-
     <Fact>
     Public Sub C2_PlayerProfileWithUnknownSpotterValueIsOfferedTheFix()
         If RunInGame(Me, "SpotterConfig") Then Return
         Directory.CreateDirectory(Game("\UserData\Other"))
         File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
-        Dim bAsked As Boolean = False
-        MyAnswers("CustomToolTip") = Sub(f)
-                                         bAsked = True
-                                         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CType(f, CustomToolTip).llAction, New Object() {EventArgs.Empty})
-                                     End Sub
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        OnDialog = Sub(f) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CType(f, CustomToolTip).llAction, New Object() {EventArgs.Empty})
+        Dim oMain As Main = StartMain("Player")
         Assert.True(oMain.chkISISpotter.Checked)
 
-        MyMessageBoxes = 0
         oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
-        Assert.True(bAsked)
         Assert.Equal("""2""", File.ReadAllLines(Game("\UserData\Other\Other.plr"))(1).Split("="c)(1))
-        Assert.Equal(1, MyMessageBoxes)
+        Assert.Equal({"CustomToolTip", Messages.mb_PLRChangeSuccessfull}, oShown)
     End Sub
 
     <Fact>
@@ -130,16 +88,12 @@ Public Class SpotterConfigClassesTests
         If RunInGame(Me, "SpotterConfig") Then Return
         Directory.CreateDirectory(Game("\UserData\Other"))
         File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
-        Dim bAsked As Boolean = False
-        MyAnswers("CustomToolTip") = Sub(f)
-                                         bAsked = True
-                                         f.Hide()
-                                     End Sub
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        OnDialog = Sub(f) f.Hide()
+        Dim oMain As Main = StartMain("Player")
 
         SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = True
         oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
-        Assert.False(bAsked)
+        Assert.DoesNotContain("CustomToolTip", oShown)
         Assert.Equal("5", New IniFile(Game("\UserData\Other\Other.plr")).GetString("Sound Options", "Sound Detail", ""))
     End Sub
 
@@ -148,7 +102,8 @@ Public Class SpotterConfigClassesTests
         If RunInGame(Me, "SpotterConfig") Then Return
         Dim oSetup As IniFile = New IniFile(Game("\UserData\Player\tempGarage.svm"))
         Call New IniFile(Game("\SpotterAddon\SpotterConfig.ini")).WriteString("miscellaneous", "AVARAGELAP", "2")
-        Dim oMain As Main = StartMain(Function(m) m.TabPage5)
+        Dim oMain As Main = StartMain("Player")
+        oMain.TabSpotterConfig.SelectedTab = oMain.TabPage5
         Dim dStop As Date = Now.AddSeconds(3)
         Do While oMain.txtFuelConsumption.Text <> "2.00" And Now < dStop
             Application.DoEvents()
@@ -172,11 +127,11 @@ Public Class SpotterConfigClassesTests
     Public Sub C10_CopyAsMakesANewProfile_CancelMakesNone()
         If RunInGame(Me, "SpotterConfig") Then Return
         Dim bOK As Boolean = True
-        MyAnswers("NewProfile") = Sub(f)
-                                      CType(f, NewProfile).txtProfileName.Text = "Copy1"
-                                      If bOK Then CType(f, NewProfile).btnOK.PerformClick() Else CType(f, NewProfile).btnCancel.PerformClick()
-                                  End Sub
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        OnDialog = Sub(f)
+                       CType(f, NewProfile).txtProfileName.Text = "Copy1"
+                       If bOK Then CType(f, NewProfile).btnOK.PerformClick() Else CType(f, NewProfile).btnCancel.PerformClick()
+                   End Sub
+        Dim oMain As Main = StartMain("Player")
 
         oMain.btnCopyAs.PerformClick()
         Assert.True(File.Exists(Game("\SpotterAddon\Profiles\Copy1.ini")))
@@ -194,7 +149,7 @@ Public Class SpotterConfigClassesTests
         If RunInGame(Me, "SpotterConfig") Then Return
         Directory.CreateDirectory(Game("\SpotterAddon\Languages"))
         File.WriteAllText(Game("\SpotterAddon\Languages\de-DE.lng"), "")
-        Dim oMain As Main = StartMain(Function(m) m.TabPage2)
+        Dim oMain As Main = StartMain("Player")
         Dim oRow As CustomMessage = CType(oMain.LayoutPanel.Controls(0), CustomMessage)
         Dim iPriority As Integer = oRow.udPriority.SelectedIndex
         Assert.Equal(New String() {"Deutsch (Deutschland)", "English (United States)"}, oMain.cboLanguage.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
@@ -214,10 +169,9 @@ Public Class SpotterConfigClassesTests
     <Fact>
     Public Sub C12_AHelpButtonShowsItsSection_OrSaysTheFileIsMissing()
         If RunInGame(Me, "SpotterConfig") Then Return
-        Dim oMain As Main = StartMain(Function(m) m.TabPage5)
-        MyMessageBoxes = 0
-        oMain.btnHelp81.PerformClick()
-        Assert.Equal(1, MyMessageBoxes)
+        Dim oMain As Main = StartMain("Player")
+        Click(oMain, oMain.TabPage5, oMain.btnHelp81)
+        Assert.Single(oShown)
 
         Directory.CreateDirectory(Game("\SpotterAddon\en-US"))
         File.WriteAllText(Game("\SpotterAddon\en-US\en-US.hlp"), "[Help81]" & vbLf & "Fuel = laps x fuel per lap." & vbLf & "Second paragraph." & vbLf)
