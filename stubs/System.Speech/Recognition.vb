@@ -10,7 +10,6 @@ Imports System.Threading
 Namespace Recognition
 
     Public Enum RecognizeMode
-        [Single] = 0
         Multiple = 1
     End Enum
 
@@ -129,7 +128,6 @@ Namespace Recognition
         Private MyGrammars As New List(Of Grammar)
         Private MyInput As TextReader
         Private MyListener As Thread
-        Private MyMode As RecognizeMode
         Private bListening As Boolean
 
         Public Event SpeechRecognized As EventHandler(Of SpeechRecognizedEventArgs)
@@ -166,7 +164,6 @@ Namespace Recognition
         ''' </summary>
         Public Sub RecognizeAsync(ByVal mode As RecognizeMode)
             If MyInput Is Nothing Then Throw New InvalidOperationException("No input is set.")
-            MyMode = mode
             bListening = True
             If MyListener Is Nothing Then
                 MyListener = New Thread(AddressOf Listen)
@@ -201,7 +198,6 @@ Namespace Recognition
                 If gr.Enabled And sPhrase IsNot Nothing Then oHeard.Add(New KeyValuePair(Of Grammar, String)(gr, sPhrase))
             Next
             If oHeard.Count = 0 Then Exit Sub
-            If MyMode = RecognizeMode.Single Then bListening = False
             For Each oPair As KeyValuePair(Of Grammar, String) In oHeard
                 oPair.Key.OnSpeechRecognized(New SpeechRecognizedEventArgs(oPair.Value))
             Next
