@@ -43,11 +43,12 @@ Public MustInherit Class MainFormTests
 
     ''' <summary>
     ''' Starts the main form as SpotterConfig's start does, with the settings at their defaults
-    ''' and, where given, the player profile last used.
+    ''' and, where given, the player profile last used and the interface language.
     ''' </summary>
-    Protected Function StartMain(Optional ByVal sLastProfileUsed As String = "") As Main
+    Protected Function StartMain(Optional ByVal sLastProfileUsed As String = "", Optional ByVal sUICulture As String = "en-US") As Main
         SpotterConfig.My.MySettings.Default.Reset()
         SpotterConfig.My.MySettings.Default.LastProfileUsed = sLastProfileUsed
+        SpotterConfig.My.MySettings.Default.UICulture = sUICulture
         tmrAnswer.Start()
         Dim oMain As Main = SpotterConfig.My.MyProject.Forms.Main
         oMain.Show()

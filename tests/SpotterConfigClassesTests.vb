@@ -81,6 +81,27 @@ Public Class SpotterConfigClassesTests
         oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
         Assert.Equal("""2""", File.ReadAllLines(Game("\UserData\Other\Other.plr"))(1).Split("="c)(1))
         Assert.Equal({"CustomToolTip", Messages.mb_PLRChangeSuccessfull}, oShown)
+        Assert.True(oMain.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub C2_ClosingThePlayerProfileCheckGivesTheMainWindowBack_DontAskAgainHolds()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Directory.CreateDirectory(Game("\UserData\Other"))
+        File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
+        OnDialog = Sub(f)
+                       Dim oOnClick As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                       oOnClick.Invoke(CType(f, CustomToolTip).chkDontAskAgain, New Object() {EventArgs.Empty})
+                       oOnClick.Invoke(CType(f, CustomToolTip).llClose, New Object() {EventArgs.Empty})
+                   End Sub
+        Dim oMain As Main = StartMain("Player")
+
+        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
+        Assert.True(oMain.Enabled)
+        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Player")
+        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
+        Assert.Equal({"CustomToolTip"}, oShown)
+        Assert.Equal("5", New IniFile(Game("\UserData\Other\Other.plr")).GetString("Sound Options", "Sound Detail", ""))
     End Sub
 
     <Fact>
@@ -164,6 +185,16 @@ Public Class SpotterConfigClassesTests
         Assert.Equal(iPriority, oRow.udPriority.SelectedIndex)
         Assert.Equal(iPriority, oRow.EventPriority)
         Assert.True(oMain.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub C11_EnglishIsOfferedUnderAnotherLanguage()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Dim oMain As Main = StartMain("Player", "de-DE")
+        Assert.Equal("Deutsch (Deutschland)", oMain.cboLanguage.Text)
+
+        oMain.cboLanguage.SelectedIndex = oMain.cboLanguage.FindStringExact("English (United States)")
+        Assert.Equal("en-US", SpotterConfig.My.MySettings.Default.UICulture)
     End Sub
 
     <Fact>

@@ -54,12 +54,28 @@ Public Class SpotterConfigTests
         Dim oMain As Main = StartMain()
         oMain.txtVolumeUpKey.Text = oMain.txtSpotterEnableHotkey.Text
         Assert.Equal({Messages.mb_KeyAlreadyUsed}, oShown)
-        Assert.Equal("v", oMain.txtVolumeDownKey.Text)
+        Assert.Equal("V", oMain.txtVolumeDownKey.Text)
 
         oMain.txtVolumeUpKey.Text = "w"
         Assert.Equal("w", oMain.txtVolumeDownKey.Text)
         oMain.txtNascarModeKey.Text = "w"
         Assert.Equal(2, oShown.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AKeyTypedOverTheSelectedOneIsRefusedWhenALoadedHotkeyHoldsIt()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Dim oMain As Main = StartMain()
+        oMain.Activate()
+        ' The default profile holds the spotter key as s.
+        oMain.txtNascarModeKey.Focus()
+        SendKeys.SendWait("s")
+        Application.DoEvents()
+        Assert.Equal({Messages.mb_KeyAlreadyUsed}, oShown)
+        Assert.Equal("N", oMain.txtNascarModeKey.Text)
+
+        Click(oMain, oMain.TabPage2, oMain.btnSave)
+        Assert.Equal("n", Setting("\SpotterAddon\Profiles\Default.ini", "Setting", "NascarKey"))
     End Sub
 
     <Fact>
@@ -87,6 +103,22 @@ Public Class SpotterConfigTests
         oMain.udDriverMonitor.SelectedIndex = 31
         Click(oMain, oMain.TabPage4, oMain.btnSave)
         Assert.Equal("-1", Setting("\SpotterAddon\Profiles\Default.ini", "Setting", "DRIVER_MONITOR"))
+    End Sub
+
+    <Fact>
+    Public Sub AKeyTypedIntoAListBoxLeavesItOnOneOfItsItems()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Dim oMain As Main = StartMain()
+        oMain.TabSpotterConfig.SelectedTab = oMain.TabPage4
+        oMain.Activate()
+        oMain.udDriverMonitor.Focus()
+        SendKeys.SendWait("x")
+        oMain.udCheckMyBest.Focus()
+        SendKeys.SendWait("n")
+        Click(oMain, oMain.TabPage4, oMain.btnSave)
+        Assert.Equal({"None", "No"}, {oMain.udDriverMonitor.Text, oMain.udCheckMyBest.Text})
+        Assert.Equal("0", Setting("\SpotterAddon\Profiles\Default.ini", "Setting", "DRIVER_MONITOR"))
+        Assert.Equal("0", Setting("\SpotterAddon\Profiles\Default.ini", "Setting", "CHECK_MY_BEST"))
     End Sub
 
     <Fact>
@@ -146,6 +178,32 @@ Public Class SpotterConfigTests
         Assert.Equal("crew chief", Setting("\SpotterAddon\Profiles\Default.ini", "COMMANDS call", "Command1"))
         Assert.Equal("box box", Setting("\SpotterAddon\Profiles\Default.ini", "COMMANDS call", "Command2"))
         Assert.Equal("#missing#", Setting("\SpotterAddon\Profiles\Default.ini", "COMMANDS call", "Command3"))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveIsOffUntilACommandIsSelected()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Directory.CreateDirectory(Game("\SpotterAddon\Profiles"))
+        File.WriteAllText(Game("\SpotterAddon\Profiles\Race.ini"), SpotterConfig.My.Resources._Default)
+        Dim oMain As Main = StartMain()
+        oMain.TabSpotterConfig.SelectedTab = oMain.TabPage3
+        Assert.False(oMain.btnRemove.Enabled)
+        oMain.tvSpotterCommands.SelectedNode = oMain.tvSpotterCommands.Nodes(0).Nodes(0)
+        Assert.True(oMain.btnRemove.Enabled)
+
+        AnswerWith = DialogResult.No
+        oMain.cboSpotterProfile.SelectedIndex = oMain.cboSpotterProfile.FindStringExact("Race")
+        Assert.False(oMain.btnRemove.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TheSpottersOwnListIsRefusedAsTheUserList_WithEitherSeparator()
+        If RunInGame(Me, "SpotterConfig") Then Return
+        Dim oMain As Main = StartMain()
+        oMain.chkMergeWithUserCommandFile.Checked = True
+        oMain.txtPilfiusCommandList.Text = Game("/SpotterAddon/SpotterCommand.lcl")
+        GetType(Control).GetMethod("OnValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMain.txtPilfiusCommandList, {EventArgs.Empty})
+        Assert.Equal({Messages.mb_UserCommandListCannotBeUsed}, oShown)
     End Sub
 
     <Fact>
@@ -253,10 +311,13 @@ Public Class SpotterConfigTests
         Assert.Equal(20D, oMain.udDriversInPoints.Value)
         Assert.True(oMain.btnDelete.Enabled)
         AnswerWith = DialogResult.Yes
+        oShown.Clear()
         oMain.btnDelete.PerformClick()
         Assert.False(File.Exists(Game("\SpotterAddon\Profiles\Race.ini")))
         Assert.Equal("Default", oMain.cboSpotterProfile.Text)
-        Assert.Contains(Messages.mb_ProfileDeletionConfirmation.Replace("[ProfileName]", """Race"""), oShown)
+        Assert.Equal(1, oMain.cboSpotterProfile.Items.Count)
+        ' The Default profile's own load message follows; no message of a missing profile.
+        Assert.Equal({Messages.mb_ProfileDeletionConfirmation.Replace("[ProfileName]", """Race"""), Messages.mb_PilfiusPathNotFound}, oShown)
     End Sub
 
     <Fact>

@@ -4,16 +4,17 @@ Public Class CustomToolTip
     Public bIgnoreProfile As Boolean = False
 
     ''' <summary>
-    ''' Hides instead of closing, so this instance's flags stay readable.
+    ''' Ends the dialog through DialogResult, which hides it and gives the owner back its input;
+    ''' this instance and its flags stay readable.
     ''' </summary>
     Private Sub llAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles llAction.Click
         bModifyProfile = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub llClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles llClose.Click
         bModifyProfile = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     ''' <summary>

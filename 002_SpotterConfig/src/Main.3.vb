@@ -102,9 +102,11 @@ Partial Public Class Main
         txtSpotterEnableHotkey.Text = ""
         txtNascarModeKey.Text = ""
         txtVolumeUpKey.Text = ""
-        txtSpotterEnableHotkey.Text = myIniFile.GetString("Setting", "SpotterKey", "")
-        txtNascarModeKey.Text = myIniFile.GetString("Setting", "NascarKey", "")
-        txtVolumeUpKey.Text = myIniFile.GetString("Setting", "Hotkey", "")
+        ' Keys are saved in lower case; the boxes show them in upper case, as typed keys are, since
+        ' Mono's CharacterCasing leaves text set by code as it is.
+        txtSpotterEnableHotkey.Text = myIniFile.GetString("Setting", "SpotterKey", "").ToUpper()
+        txtNascarModeKey.Text = myIniFile.GetString("Setting", "NascarKey", "").ToUpper()
+        txtVolumeUpKey.Text = myIniFile.GetString("Setting", "Hotkey", "").ToUpper()
         ' There is a single Hotkey key, so the volume down box always shows the same value as
         ' volume up.
         txtVolumeDownKey.Text = txtVolumeUpKey.Text
@@ -315,10 +317,10 @@ Partial Public Class Main
             Else
                 'Finally, check if the submited command list file is the same belonging to the core spotter:
 
-                If txtPilfiusCommandList.Text = myIniFile.GetString("Setting", "COMMAND_PATH", AppStartupPath & "\SpotterAddon\SpotterCommand.lcl") Then
+                If txtPilfiusCommandList.Text.Replace("\", "/") = myIniFile.GetString("Setting", "COMMAND_PATH", AppStartupPath & "\SpotterAddon\SpotterCommand.lcl").Replace("\", "/") Then
                     ' The core spotter's own list, COMMAND_PATH or its default under SpotterAddon,
-                    ' cannot serve as the user list. The test is an exact, case-sensitive string
-                    ' match.
+                    ' cannot serve as the user list. The test is a case-sensitive string match of
+                    ' the two paths, with either separator.
                     MessageBox.Show(My.Resources.messages.mb_UserCommandListCannotBeUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtPilfiusCommandList.BackColor = Color.Yellow
                     txtPilfiusCommandList.Focus()
@@ -457,7 +459,7 @@ Partial Public Class Main
 
             'Finally, check if the submited command list file is the same belonging to the core spotter:
 
-            If PilfiusCommandsBrowseDialog.FileName <> myIniFile.GetString("Setting", "COMMAND_PATH", AppStartupPath & "\SpotterAddon\SpotterCommand.lcl") Then
+            If PilfiusCommandsBrowseDialog.FileName.Replace("\", "/") <> myIniFile.GetString("Setting", "COMMAND_PATH", AppStartupPath & "\SpotterAddon\SpotterCommand.lcl").Replace("\", "/") Then
                 txtPilfiusCommandList.Text = PilfiusCommandsBrowseDialog.FileName
                 ValidatePilfiusCommandList()
             Else

@@ -83,10 +83,12 @@ Partial Public Class Main
 
     Private Sub txtVolumeUpKey_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVolumeUpKey.TextChanged
         ' A key already used by one of the other two hotkeys is refused. Undo restores the
-        ' previous text, which raises TextChanged again with a value that passes.
+        ' previous text, which raises TextChanged again with a value that passes. Under Mono a key
+        ' typed over the selected one is undone in two steps, the first leaving the box empty.
         If txtVolumeUpKey.Text <> "" And ((txtVolumeUpKey.Text = txtSpotterEnableHotkey.Text Or txtVolumeUpKey.Text = txtNascarModeKey.Text)) Then
             MessageBox.Show(My.Resources.messages.mb_KeyAlreadyUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtVolumeUpKey.Undo()
+            If txtVolumeUpKey.Text = "" Then txtVolumeUpKey.Undo()
         Else
             ' Only the volume-up key drives the volume-down box. A rejected key never reaches it.
             txtVolumeDownKey.Text = txtVolumeUpKey.Text
@@ -116,6 +118,7 @@ Partial Public Class Main
         If txtNascarModeKey.Text <> "" And ((txtNascarModeKey.Text = txtVolumeUpKey.Text Or txtNascarModeKey.Text = txtSpotterEnableHotkey.Text)) Then
             MessageBox.Show(My.Resources.messages.mb_KeyAlreadyUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtNascarModeKey.Undo()
+            If txtNascarModeKey.Text = "" Then txtNascarModeKey.Undo()
         End If
         txtNascarModeKey.SelectAll()
     End Sub
@@ -124,6 +127,7 @@ Partial Public Class Main
         If txtSpotterEnableHotkey.Text <> "" And ((txtSpotterEnableHotkey.Text = txtVolumeUpKey.Text Or txtSpotterEnableHotkey.Text = txtNascarModeKey.Text)) Then
             MessageBox.Show(My.Resources.messages.mb_KeyAlreadyUsed, My.Resources.messages.mb_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtSpotterEnableHotkey.Undo()
+            If txtSpotterEnableHotkey.Text = "" Then txtSpotterEnableHotkey.Undo()
         End If
         txtSpotterEnableHotkey.SelectAll()
     End Sub

@@ -220,7 +220,11 @@ Partial Public Class Main
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If MessageBox.Show(Replace(My.Resources.messages.mb_ProfileDeletionConfirmation, "[ProfileName]", Chr(34) & cboSpotterProfile.Text & Chr(34)), My.Resources.messages.mb_Title, MessageBoxButtons.YesNo) = DialogResult.Yes Then
             My.Computer.FileSystem.DeleteFile(myIniFile.FileName)
+            ' Under Mono, removing the selected entry raises SelectedIndexChanged with no profile
+            ' name, so the entry goes while the handler is off.
+            RemoveHandler cboSpotterProfile.SelectedIndexChanged, AddressOf cboSpotterProfile_SelectedIndexChanged
             cboSpotterProfile.Items.RemoveAt(cboSpotterProfile.SelectedIndex)
+            AddHandler cboSpotterProfile.SelectedIndexChanged, AddressOf cboSpotterProfile_SelectedIndexChanged
             ' The active profile is still in the list because it cannot be the deleted one.
             cboSpotterProfile.SelectedIndex = cboSpotterProfile.FindStringExact(My.Settings.ActiveSpotterProfile)
         End If

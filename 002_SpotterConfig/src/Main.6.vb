@@ -8,15 +8,16 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Lists the native name of each culture that has a language file in SpotterAddon\Languages,
-    ''' and of the current UI culture, and selects the current one. Selecting raises
-    ''' cboLanguage_SelectedIndexChanged, which acts only once the form is created.
+    ''' of the current UI culture and of en-US, the built-in resources' own, and selects the
+    ''' current one. Selecting raises cboLanguage_SelectedIndexChanged, which acts only once the
+    ''' form is created.
     ''' </summary>
     Private Sub FillLanguageCombo()
         Dim sLanguagesPath As String = AppStartupPath & SpotterAddonFolder & LanguagesFolder
 
         cboLanguage.Items.Clear()
         For Each culture As CultureInfo In CultureInfo.GetCultures(CultureTypes.AllCultures)
-            If culture.Name = My.Settings.UICulture Or My.Computer.FileSystem.FileExists(sLanguagesPath & "\" & culture.Name & LanguageFileExtension) Then
+            If culture.Name = My.Settings.UICulture Or culture.Name = "en-US" Or My.Computer.FileSystem.FileExists(sLanguagesPath & "\" & culture.Name & LanguageFileExtension) Then
                 cboLanguage.Items.Add(culture.NativeName)
             End If
         Next
@@ -59,7 +60,7 @@ Partial Public Class Main
         If sSoundDetail <> "2" And sSoundDetail <> "0" And Not bIgnoreProfile And Not CustomToolTip.bIgnoreProfile Then
             CustomToolTip.lblTitle.Text = My.Resources.messages.mb_Title
             CustomToolTip.lblMessage.Text = My.Resources.messages.mb_PLRInvalidValues
-            ' CustomToolTip hides itself, which ends the dialog and keeps its flags readable.
+            ' CustomToolTip ends the dialog through its DialogResult and keeps its flags readable.
             CustomToolTip.ShowDialog()
             If CustomToolTip.bModifyProfile Then
                 plr.WriteString("Sound Options", "Sound Detail", IIf(chkISISpotter.Checked, """2""", """0"""))

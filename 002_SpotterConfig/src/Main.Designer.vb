@@ -809,6 +809,7 @@ Partial Class Main
         Me.udCheckMyBest.Items.Add(resources.GetString("udCheckMyBest.Items"))
         Me.udCheckMyBest.Items.Add(resources.GetString("udCheckMyBest.Items1"))
         Me.udCheckMyBest.Name = "udCheckMyBest"
+        Me.udCheckMyBest.ReadOnly = True
         '
         'Label64
         '
@@ -883,6 +884,7 @@ Partial Class Main
         Me.udDriverMonitor.Items.Add(resources.GetString("udDriverMonitor.Items30"))
         Me.udDriverMonitor.Items.Add(resources.GetString("udDriverMonitor.Items31"))
         Me.udDriverMonitor.Name = "udDriverMonitor"
+        Me.udDriverMonitor.ReadOnly = True
         '
         'Label43
         '
