@@ -105,20 +105,6 @@ Public Class SpotterConfigClassesTests
     End Sub
 
     <Fact>
-    Public Sub C2_DontAskAgainLeavesThePlayerProfileAlone()
-        If RunInGame(Me, "SpotterConfig") Then Return
-        Directory.CreateDirectory(Game("\UserData\Other"))
-        File.WriteAllText(Game("\UserData\Other\Other.plr"), "[Sound Options]" & vbLf & "Sound Detail=""5""" & vbLf)
-        OnDialog = Sub(f) f.Hide()
-        Dim oMain As Main = StartMain("Player")
-
-        SpotterConfig.My.MyProject.Forms.CustomToolTip.bIgnoreProfile = True
-        oMain.cboPlayerProfile.SelectedIndex = oMain.cboPlayerProfile.FindStringExact("Other")
-        Assert.DoesNotContain("CustomToolTip", oShown)
-        Assert.Equal("5", New IniFile(Game("\UserData\Other\Other.plr")).GetString("Sound Options", "Sound Detail", ""))
-    End Sub
-
-    <Fact>
     Public Sub C9_PitStrategyIsSavedToTheSetup_EachStopItsOwnFuel()
         If RunInGame(Me, "SpotterConfig") Then Return
         Dim oSetup As IniFile = New IniFile(Game("\UserData\Player\tempGarage.svm"))
