@@ -128,6 +128,14 @@ Public Class SpotterConfigClassesTests
         Assert.Equal("7", oSetup.GetString("General", "Pitstop1Setting", ""))
         Assert.Equal("9", oSetup.GetString("General", "Pitstop2Setting", ""))
         Assert.Equal("0", oSetup.GetString("General", "//Pitstop3Setting", ""))
+
+        ' Three stops give 4, 2, 2 and 2 laps, and stop 3 gets two laps more.
+        oMain.PitStrat.nlrPitstops.btnIncrement.PerformClick()
+        oMain.PitStrat.nlrPit3.btnIncrement.PerformClick()
+        oMain.PitStrat.nlrPit3.btnIncrement.PerformClick()
+        oMain.btnSaveToSetup.PerformClick()
+        Assert.Equal("5", oSetup.GetString("General", "Pitstop1Setting", ""))
+        Assert.Equal("9", oSetup.GetString("General", "Pitstop3Setting", ""))
     End Sub
 
     <Fact>
@@ -149,6 +157,13 @@ Public Class SpotterConfigClassesTests
         oMain.btnCopyAs.PerformClick()
         Assert.Equal("", SpotterConfig.My.MyProject.Forms.NewProfile.NewProfileName)
         Assert.Equal(2, oMain.cboSpotterProfile.Items.Count)
+
+        ' Cancel on the save question keeps Copy1 loaded, and the list shows it again.
+        AnswerWith = DialogResult.Cancel
+        oShown.Clear()
+        oMain.cboSpotterProfile.SelectedIndex = oMain.cboSpotterProfile.FindStringExact("Default")
+        Assert.Equal({Messages.mb_SaveChangesToProfile.Replace("[ProfileName]", "Copy1")}, oShown)
+        Assert.Equal("Copy1", oMain.cboSpotterProfile.Text)
     End Sub
 
     <Fact>

@@ -24,7 +24,7 @@ Partial Public Class Main
         Try
 
             Progress += 1
-            If CInt(My.Computer.Info.OSVersion.ToString.Substring(0, 1)) > 5 Then
+            If CInt(My.Computer.Info.OSVersion.ToString.Split(".")(0)) > 5 Then
                 Dim oUserAccountControlKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey(sUACRegKey)
                 If Not oUserAccountControlKey Is Nothing Then
                     If oUserAccountControlKey.GetValue("EnableLUA") = 1 Then
@@ -264,7 +264,7 @@ Partial Public Class Main
 
         Next
         tvSpotterCommands.ExpandAll()
-        tvSpotterCommands.SelectedNode = tvSpotterCommands.Nodes(0)
+        If tvSpotterCommands.Nodes.Count > 0 Then tvSpotterCommands.SelectedNode = tvSpotterCommands.Nodes(0)
         tvSpotterCommands.SelectedNode = Nothing
         tvFixedSpotterCommands.Nodes.Clear()
         oNewNode = New TreeNode(My.Resources.messages.ResourceManager.GetString("vc_Fuel_Commands"))

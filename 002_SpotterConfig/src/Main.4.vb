@@ -157,7 +157,7 @@ Partial Public Class Main
 
     Private Sub udTireWearHigh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udTireWearHigh.ValueChanged
         If udTireWearLow.Value > (udTireWearHigh.Value - 1) Then
-            udTireWearLow.Value = udTireWearLow.Value - udTireWearLow.Increment
+            udTireWearLow.Value = udTireWearHigh.Value - udTireWearLow.Increment
         End If
     End Sub
 

@@ -151,12 +151,16 @@ Partial Public Class Main
             If ProfileIsDirty() And My.Computer.FileSystem.FileExists(myIniFile.FileName) Then
                 UserAnswer = MessageBox.Show(Replace(My.Resources.messages.mb_SaveChangesToProfile, "[ProfileName]", myIniFile.ShortFileName), My.Resources.messages.mb_Title, MessageBoxButtons.YesNoCancel)
                 ' Yes saves before switching and No discards. Cancel returns before the selected
-                ' profile is loaded, so the previous profile stays in myIniFile.
+                ' profile is loaded, so the previous profile stays in myIniFile; the list shows it
+                ' again, selected while the handler is off so that nothing is asked twice.
                 Select Case UserAnswer
                     Case MsgBoxResult.Yes
                         SaveConfigs()
                     Case MsgBoxResult.No
                     Case MsgBoxResult.Cancel
+                        RemoveHandler cboSpotterProfile.SelectedIndexChanged, AddressOf cboSpotterProfile_SelectedIndexChanged
+                        cboSpotterProfile.SelectedIndex = cboSpotterProfile.FindStringExact(myIniFile.ShortFileName)
+                        AddHandler cboSpotterProfile.SelectedIndexChanged, AddressOf cboSpotterProfile_SelectedIndexChanged
                         Exit Sub
                 End Select
             End If
