@@ -4,11 +4,9 @@
 # stubs/programs where the settings program looks for them.
 #   ./start.sh vr [VR arguments]     VR.exe in run/game/SpotterAddon/VR, phrases on standard input
 #   ./start.sh config                SpotterConfig.exe in run/game/SpotterConfig
-# MONO_MANAGED_WATCHER=1: Mono's file watcher then also sees plain saves of grammars.xml and
-# SpotterCommand.lcl, not only changes of their attributes.
 set -e
 cd "$(dirname "$0")"
-export MONO_IOMAP=all MONO_MANAGED_WATCHER=1 DISPLAY="${DISPLAY:-:99}" PATH="$PWD/run/programs:$PATH"
+export MONO_IOMAP=all DISPLAY="${DISPLAY:-:99}" PATH="$PWD/run/programs:$PATH"
 dotnet build -nologo -v q 001_VR/src/VR.vbproj >&2
 dotnet build -nologo -v q 002_SpotterConfig/src/SpotterConfig.vbproj >&2
 [ -d run/game ] || { mkdir -p run; cp -r stubs/game run/game; }

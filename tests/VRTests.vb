@@ -139,6 +139,16 @@ Public Class VRTests
     End Sub
 
     <Fact>
+    Public Sub V1_MissingGrammarsFileIsToldAndTheSpotterStillListens()
+        File.Delete(Path.Combine(sVR, "grammars.xml"))
+        Start()
+        Say("Spotter", "fuel status")
+
+        WaitFor(Function() ReadFile("Output.txt") = "fuel status" & Environment.NewLine)
+        Assert.True(Logged("Unable to initialize the followong XML grammars: Game Grammar, Admin Grammar, Admin Players, Admin Numbers."))
+    End Sub
+
+    <Fact>
     Public Sub V2_SpotterNameEnablesCommandsWhichGoToOutput()
         Start()
         Say("fuel status", "Spotter")
@@ -215,11 +225,16 @@ Public Class VRTests
         Start()
         WaitForWatchers()
         File.WriteAllText(Path.Combine(sVR, "grammars.xml"), ReadFile("grammars.xml").Replace("</GameGrammar>", "<entry call=""Wipers"" repeat=""1"" data=""w"" /></GameGrammar>"))
-        File.SetLastWriteTime(Path.Combine(sVR, "grammars.xml"), Now)
 
         WaitFor(Function() Logged("XML grammars reloaded."))
         Say("wipers")
         WaitFor(Function() Recognized("Wipers").Length = 1)
+
+        ' A grammar missing from the file fails the reload, and the grammars in use stay.
+        File.WriteAllText(Path.Combine(sVR, "grammars.xml"), ReadFile("grammars.xml").Replace("AdminNumbers", "Numbers"))
+        WaitFor(Function() Spoken("Unable to reload all XML grammars.  Error Message is AdminNumbers is missing."))
+        Say("wipers")
+        WaitFor(Function() Recognized("Wipers").Length = 2)
     End Sub
 
     <Fact>
@@ -227,7 +242,6 @@ Public Class VRTests
         Start()
         WaitForWatchers()
         File.AppendAllText(Path.Combine(sVR, "SpotterCommand.lcl"), "COMMAND ""Carl Berg""" & vbLf)
-        File.SetLastWriteTime(Path.Combine(sVR, "SpotterCommand.lcl"), Now)
 
         WaitFor(Function() ReadFile("grammars.xml").Contains("<entry call=""Carl Berg"" repeat=""1"" data="" carl berg"" />"))
         Assert.Contains("<entry call=""Anna Berg"" repeat=""1"" data="" anna berg"" />", ReadFile("grammars.xml"))

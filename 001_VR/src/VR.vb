@@ -140,13 +140,12 @@ Public Class VR
         ' The filters are the file-name constants with their leading backslash removed.
         fswGrammars.Filter = sXMLGrammars.Replace("\", "")
         fswGrammars.EnableRaisingEvents = True
-        ' Only attribute changes raise events, so the handlers run after a save that changes the
-        ' file's attributes.
-        fswGrammars.NotifyFilter = IO.NotifyFilters.Attributes
+        ' A save changes the file's last write time, which raises the events.
+        fswGrammars.NotifyFilter = IO.NotifyFilters.LastWrite
         fswSpotterCommands.Path = Application.StartupPath
         fswSpotterCommands.Filter = sSpotterCommandListFile.Replace("\", "")
         fswSpotterCommands.EnableRaisingEvents = True
-        fswSpotterCommands.NotifyFilter = IO.NotifyFilters.Attributes
+        fswSpotterCommands.NotifyFilter = IO.NotifyFilters.LastWrite
 
     End Sub
 
@@ -376,7 +375,8 @@ Public Class VR
         Dim gr As Grammar
         Try 'managed exceptions
             gbGrammar.Culture = New CultureInfo("en-US")
-            ' If building fails, the function returns Nothing because gr is never assigned.
+            ' If building fails, as with no grammar read, an empty grammar is returned, so the
+            ' engine always has one to load.
             gbGrammar.Append(New Choices(oGrammar.CallArray))
             gr = New Grammar(gbGrammar)
             gr.Name = oGrammar.Name
@@ -385,6 +385,7 @@ Public Class VR
             Log("Unable to initialize commands. Error messages is: " & ex.Message)
             ss.SpeakAsync("Unable to initialize commands. Error messages is " & ex.Message)
             lblDebugingMessage.Text = "Unable to initialize commands." & vbCrLf & ex.Message
+            gr = New Grammar(gbGrammar)
         End Try
 
         Try
@@ -771,8 +772,9 @@ Public Class VR
         Try
             sr.UnloadGrammar(gr)
             ' oNew is filled through ByRef. If the named element is missing from the file,
-            ' ReadXMLGrammar leaves it unset.
+            ' ReadXMLGrammar leaves it unset and the reload fails.
             ReadXMLGrammar(oNew, oGrammar.Name, arrAdditionalCommands)
+            If oNew Is Nothing Then Throw New XmlException(oGrammar.Name & " is missing.")
             grNew = CreateAdminGrammar(oNew)
         Catch ex As Exception
             bError = True
