@@ -269,6 +269,7 @@ Public Class VRTests
         SecondLaunch("terminate")
 
         Assert.True(oVR.WaitForExit(30000))
+        Assert.EndsWith("Received command line argument: terminate", ReadFile("Log.txt").TrimEnd())
     End Sub
 
     <Fact>
@@ -290,6 +291,8 @@ Public Class VRTests
         Dim oGame As Process = Process.Start(Path.Combine(sGame, "rFactor"), "600")
         Try
             Start()
+            ' VR looks for the game while its window loads, before it listens.
+            WaitForWatchers()
             oGame.Kill()
 
             Assert.True(oVR.WaitForExit(90000))

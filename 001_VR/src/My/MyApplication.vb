@@ -40,6 +40,8 @@ Namespace My
                     Dim sArg As String = e.CommandLine(0).ToLower()
                     If sArg = "terminate" Then
                         My.Forms.VR.Close()
+                        ' The closed form is disposed; anything below would make My.Forms open a new one.
+                        Exit Sub
                     ElseIf sArg = "reload" Then
                         My.Forms.VR.ReInitializeCommands()
                     ElseIf sArg = "pitstrategy" Then
@@ -57,7 +59,7 @@ Namespace My
                     Else
                         My.Forms.VR.lblDebugingMessage.Text = "Unrecognized application parameter." & vbCrLf & "Correct Parameters are:" & vbCrLf & "    terminate" & vbCrLf & "    reload"
                     End If
-                    ' Runs for every first argument, including unrecognized ones.
+                    ' Runs for every first argument but terminate, including unrecognized ones.
                     My.Forms.VR.DoUpdateDebuggingMessage("Last command line received is: " & e.CommandLine(0).ToLower())
                 End If
             Catch ex As Exception
