@@ -308,7 +308,7 @@ Public Class VR
         oIniFile = Nothing
 
         For i = 0 To sArcCommands.GetUpperBound(0)
-            If sArcCommands(i).ToString() Like "Command*" And sArcCommands(i).ToString() Like "*=*" Then
+            If sArcCommands(i) Like "Command*" And sArcCommands(i) Like "*=*" Then
                 If sSpotterNames Is Nothing Then
                     ReDim sSpotterNames(0)
                 Else

@@ -314,7 +314,7 @@ Partial Public Class Main
 
     Private Sub optLiters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLiters.CheckedChanged
         If optLiters.Checked Then
-            MyConversionFactor = 1  'Define current conversion rate
+            MyConversionFactor = dblLitersConversion  'Define current conversion rate
             RefreshConsumption()
             PitStrat.UnitOfMeasure = PitStrategy.UnitsOfMesasure.Liters
 

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On 
 
-Imports SpotterConfig.clsPoints
 Imports System.Globalization
 
 
@@ -171,7 +170,7 @@ Partial Public Class Main
             btnCopyAs.Enabled = True
             btnSetAsActive.Enabled = True
             myIniFile = Nothing
-            myIniFile = New IniFile(AppStartupPath & "\SpotterAddon\Profiles\" & CStr(cboSpotterProfile.Text) & ".ini")
+            myIniFile = New IniFile(AppStartupPath & "\SpotterAddon\Profiles\" & cboSpotterProfile.Text & ".ini")
             LoadIniFile()
         Else
             TabSpotterConfig.Enabled = False

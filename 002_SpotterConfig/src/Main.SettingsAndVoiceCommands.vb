@@ -63,7 +63,7 @@ Partial Public Class Main
         Dim psProfiles As FileInfo
         Dim target As String
         Dim arFiles() As FileInfo
-        Dim strPilfiusNotFoundMessage As String = Replace(My.Resources.messages.mb_PitFolderNotFound, "[AppStartupPath]", AppStartupPath)
+        Dim strPitFolderNotFoundMessage As String = Replace(My.Resources.messages.mb_PitFolderNotFound, "[AppStartupPath]", AppStartupPath)
         Dim strLastSoundPackUsed As String = ""
         Dim strLastRFVersionUsed As String = ""
 
@@ -131,9 +131,9 @@ Partial Public Class Main
             If Me.Created Then
                 ' Before the form is shown, errors are appended to strLoadErrorMessageStack
                 ' instead of opening one dialog per problem.
-                MessageBox.Show(strPilfiusNotFoundMessage)
+                MessageBox.Show(strPitFolderNotFoundMessage)
             Else
-                strLoadErrorMessageStack = strLoadErrorMessageStack & ControlChars.NewLine & strPilfiusNotFoundMessage
+                strLoadErrorMessageStack = strLoadErrorMessageStack & ControlChars.NewLine & strPitFolderNotFoundMessage
             End If
         End If
 

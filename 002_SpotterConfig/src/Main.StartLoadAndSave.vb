@@ -24,7 +24,7 @@ Partial Public Class Main
         Try
 
             Progress += 1
-            If CInt(My.Computer.Info.OSVersion.ToString.Split(".")(0)) > 5 Then
+            If CInt(My.Computer.Info.OSVersion.Split(".")(0)) > 5 Then
                 Dim oUserAccountControlKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey(sUACRegKey)
                 If Not oUserAccountControlKey Is Nothing Then
                     If oUserAccountControlKey.GetValue("EnableLUA") = 1 Then
@@ -109,8 +109,8 @@ Partial Public Class Main
             InitializeShortcuts()
 
             Progress += 1
-            ' The factor is 1 for liters and dblGallonsConversion otherwise.
-            MyConversionFactor = IIf(optLiters.Checked, 1, dblGallonsConversion)
+            ' The factor is dblLitersConversion for liters and dblGallonsConversion otherwise.
+            MyConversionFactor = IIf(optLiters.Checked, dblLitersConversion, dblGallonsConversion)
             Progress += 1
             tmrRefreshConsumption.Start()
 
