@@ -328,7 +328,6 @@ Public Class VR
 
     Private Function CreateInitialGrammar(ByVal sSpotterCall() As String) As Grammar
         Dim gbGrammar As New GrammarBuilder
-        Dim ChoicesSystemCalls As Choices = New Choices()
         Try 'managed exceptions
 
             gbGrammar.Culture = New CultureInfo("en-US")
@@ -348,7 +347,6 @@ Public Class VR
     Private Function CreateDebugGrammar() As Grammar
         Dim gbGrammar As New GrammarBuilder
         Dim sRecoCommands As String
-        Dim ChoicesSystemCalls As Choices = New Choices()
         Try 'managed exceptions
             sRecoCommands = ""
             gbGrammar.Culture = New CultureInfo("en-US")
@@ -400,7 +398,6 @@ Public Class VR
         'all words should be picked up
 
         Dim gbGrammar As New GrammarBuilder
-        Dim ChoicesSystemCalls As Choices = New Choices()
 
         Dim CommandsFile As IO.StreamReader
         Dim sInputLine As String

@@ -2,8 +2,7 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     Private Sub SaveGeneralSettings(ByVal TargetFile As IniFile)
-        Dim strCarVersion As String = ""
-        Dim strRFVersionToValue As String = ""
+        Dim strRFVersion As String = ""
 
         'Setting
         TargetFile.WriteBoolean("Setting", "NascarMode", chkNascarMode.Checked)
@@ -61,16 +60,16 @@ Partial Public Class Main
         TargetFile.WriteString("Setting", "MAX_TEMP_BRAKE_CONTROL", (udBrakeTempHigh.Value / 100))
 
         If optv1_250.Checked Then
-            strCarVersion = "1.250"
+            strRFVersion = "1.250"
         ElseIf optv1_255.Checked Then
-            strCarVersion = "1.255"
+            strRFVersion = "1.255"
         Else
             ' Only the first prefix and the first "v" are removed, and the prefix is always added
             ' back at save, so the stored value carries exactly one prefix. For example, "v1.3"
             ' becomes "1.3".
-            strCarVersion = Trim(Replace(Replace(txtrFactorVersion.Text, srFactorVersionPrefix, "", 1, 1), "v", "", 1, 1))
+            strRFVersion = Trim(Replace(Replace(txtrFactorVersion.Text, srFactorVersionPrefix, "", 1, 1), "v", "", 1, 1))
         End If
-        TargetFile.WriteString("Setting", "RF_VERSION", srFactorVersionPrefix & strCarVersion)
+        TargetFile.WriteString("Setting", "RF_VERSION", srFactorVersionPrefix & strRFVersion)
     End Sub
 
     Private Sub txtVolumeUpKey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVolumeUpKey.Click
