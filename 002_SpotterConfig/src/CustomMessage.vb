@@ -317,7 +317,7 @@ Public Class CustomMessage
     ''' </summary>
     Public Sub ChangeUICulture()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CustomMessage))
-        Dim SS As Integer
+        Dim iSelectedPriority As Integer
 
         ' Layout is suspended so that the several ApplyResources calls relayout the row only once,
         ' at ResumeLayout.
@@ -325,7 +325,7 @@ Public Class CustomMessage
 
         ' The index is saved first and restored after the items are rebuilt. The selection is
         ' dropped before Items.Clear, which under Mono keeps the old index and shifts it on each Add.
-        SS = Me.udPriority.SelectedIndex
+        iSelectedPriority = Me.udPriority.SelectedIndex
 
         ' Localize Label
         lblMessageName.Text = My.Resources.messages.ResourceManager.GetString("cm_" & Replace(Me.SectionName, " ", "_"))
@@ -342,7 +342,7 @@ Public Class CustomMessage
         udPriority.Items.Add(resources.GetString(udPriority.Name & ".Items3"))
         udPriority.Items.Add(resources.GetString(udPriority.Name & ".Items4"))
 
-        Me.udPriority.SelectedIndex = SS
+        Me.udPriority.SelectedIndex = iSelectedPriority
 
         ' Localize "Enabled" checkbox
         resources.ApplyResources(chkMessageEnabled, chkMessageEnabled.Name)
